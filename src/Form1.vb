@@ -47,7 +47,7 @@ Public Class Form1
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim lresult As [Integer]
+            Dim lresult As Integer
             lresult = AxPDFViewer1.LoadPDFFile(OpenFileDialog1.FileName)
 
             ' Only -1 and -2 show a message; any other result shows nothing.
