@@ -10,9 +10,10 @@ Public Class AxPDFViewer
         XKnownColor.Navy, XKnownColor.Olive, XKnownColor.Orange, XKnownColor.Purple, XKnownColor.Red, XKnownColor.Silver, _
         XKnownColor.Teal, XKnownColor.White, XKnownColor.Yellow}
 
-    Private document As PdfDocument
-    ' Each stamp put on the document, with the annotations of its page.
-    Private ReadOnly stamps As New Dictionary(Of PdfRubberStampAnnotation, PdfAnnotations)
+    ' The loaded file, and each stamp put on it. PDFsharp saves a document only once, so every
+    ' save opens the file anew and puts the stamps on it.
+    Private loaded As Byte()
+    Private ReadOnly stamps As New List(Of Action(Of PdfDocument))
 
     ' Kept and not used: the stand-in has no OCX state.
     Public Property OcxState As System.Windows.Forms.AxHost.State
@@ -27,13 +28,14 @@ Public Class AxPDFViewer
     Public Function LoadPDFFile(ByVal fileName As String) As Integer
         Dim needsPassword As Boolean = False
         Try
-            Dim opened As PdfDocument = PdfReader.Open(fileName, PdfDocumentOpenMode.Modify, _
+            Dim data As Byte() = File.ReadAllBytes(fileName)
+            Dim opened As PdfDocument = PdfReader.Open(New MemoryStream(data), PdfDocumentOpenMode.Modify, _
                 Sub(args As PdfPasswordProviderArgs)
                     needsPassword = True
                     args.Abort = True
                 End Sub)
             If opened Is Nothing Then Return -2
-            document = opened
+            loaded = data
             stamps.Clear()
             Return 0
         Catch ex As Exception
@@ -45,33 +47,36 @@ Public Class AxPDFViewer
     ' positions in Form1's lists.
     Public Sub PDFAddStamp(ByVal page As Integer, ByVal icon As Integer, ByVal left As Integer, ByVal top As Integer, _
             ByVal width As Integer, ByVal height As Integer, ByVal color As Integer, ByVal text As String)
-        If document Is Nothing Then Return
-        Dim target As PdfPage = document.Pages(page - 1)
-        Dim pageHeight As Double = target.Height.Point
-        Dim stamp As New PdfRubberStampAnnotation(document)
-        stamp.Icon = CType(icon + 1, PdfRubberStampAnnotationIcon)
-        stamp.Rectangle = New PdfRectangle(New XPoint(left, pageHeight - top - height), New XPoint(left + width, pageHeight - top))
-        ' PDFsharp gives a new stamp a colour of its own; transparent leaves the stamp with none.
-        If Colors(color) = XKnownColor.Transparent Then
-            stamp.Elements.Remove("/C")
-        Else
-            stamp.Color = XColor.FromKnownColor(Colors(color))
-        End If
-        stamp.Contents = text
-        target.Annotations.Add(stamp)
-        stamps.Add(stamp, target.Annotations)
+        If loaded Is Nothing Then Return
+        stamps.Add( _
+            Sub(document As PdfDocument)
+                Dim target As PdfPage = document.Pages(page - 1)
+                Dim pageHeight As Double = target.Height.Point
+                Dim stamp As New PdfRubberStampAnnotation(document)
+                stamp.Icon = CType(icon + 1, PdfRubberStampAnnotationIcon)
+                stamp.Rectangle = New PdfRectangle(New XPoint(left, pageHeight - top - height), New XPoint(left + width, pageHeight - top))
+                ' PDFsharp gives a new stamp a colour of its own; transparent leaves the stamp with none.
+                If Colors(color) = XKnownColor.Transparent Then
+                    stamp.Elements.Remove("/C")
+                Else
+                    stamp.Color = XColor.FromKnownColor(Colors(color))
+                End If
+                stamp.Contents = text
+                target.Annotations.Add(stamp)
+            End Sub)
     End Sub
 
     Public Sub PDFClearStamp()
-        For Each stamp As KeyValuePair(Of PdfRubberStampAnnotation, PdfAnnotations) In stamps
-            stamp.Value.Remove(stamp.Key)
-        Next
         stamps.Clear()
     End Sub
 
     Public Function SavePDF(ByVal fileName As String) As Boolean
-        If document Is Nothing Then Return False
+        If loaded Is Nothing Then Return False
         Try
+            Dim document As PdfDocument = PdfReader.Open(New MemoryStream(loaded), PdfDocumentOpenMode.Modify)
+            For Each stamp As Action(Of PdfDocument) In stamps
+                stamp(document)
+            Next
             document.Save(fileName)
             Return True
         Catch ex As Exception

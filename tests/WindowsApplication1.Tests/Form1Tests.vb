@@ -119,15 +119,19 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub SavePdfWritesTheLoadedPdfAndShowsNothingWhenItFails()
+    Public Sub SavePdfWritesTheLoadedPdfAgainAfterEachStampAndShowsNothingWhenItFails()
         Dim saved As String = Path.Combine(folder, "saved.pdf")
+        Dim savedAgain As String = Path.Combine(folder, "saved-again.pdf")
         Using form As Form1 = ShowForm()
             Assert.Empty(ClickAnswering(form, "Button3", saved))
             Assert.False(File.Exists(saved))
             ClickAnswering(form, "Button1", MakePdf("plain.pdf"))
             Assert.Equal({"Save " & saved & " Completed"}, ClickAnswering(form, "Button3", saved))
+            AddStamp(form, "Draft", "red", "10", "10", "50", "50", "draft")
+            Assert.Equal({"Save " & savedAgain & " Completed"}, ClickAnswering(form, "Button3", savedAgain))
         End Using
-        Assert.Equal(1, PdfReader.Open(saved, PdfDocumentOpenMode.Import).PageCount)
+        Assert.Equal(0, PdfReader.Open(saved, PdfDocumentOpenMode.Import).Pages(0).Annotations.Count)
+        Assert.Equal(1, PdfReader.Open(savedAgain, PdfDocumentOpenMode.Import).Pages(0).Annotations.Count)
     End Sub
 
 End Class
