@@ -65,11 +65,15 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        ' CInt throws if a box is empty or not a number, and rounds fractions to even, so "12.5"
-        ' gives 12 and "13.5" gives 14. The icon and colour lists are passed by index, not by
-        ' text.
-        AxPDFViewer1.PDFAddStamp(1, cbostampicon.SelectedIndex, CInt(txtleft.Text), CInt(txttop.Text), _
-                CInt(txtwidth.Text), CInt(txtheight.Text), cbostampcolor.SelectedIndex, txtstamptext.Text)
+        ' CInt rounds fractions to even, so "12.5" gives 12 and "13.5" gives 14; a box that is empty,
+        ' not a number or too large shows why and adds no stamp. The icon and colour lists are passed
+        ' by index, not by text.
+        Try
+            AxPDFViewer1.PDFAddStamp(1, cbostampicon.SelectedIndex, CInt(txtleft.Text), CInt(txttop.Text), _
+                    CInt(txtwidth.Text), CInt(txtheight.Text), cbostampcolor.SelectedIndex, txtstamptext.Text)
+        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click

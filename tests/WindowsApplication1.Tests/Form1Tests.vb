@@ -54,8 +54,8 @@ Public Class Form1Tests
         Return Nothing
     End Function
 
-    Private Shared Sub AddStamp(ByVal form As Form1, ByVal icon As String, ByVal color As String, ByVal left As String, _
-            ByVal top As String, ByVal width As String, ByVal height As String, ByVal text As String)
+    Private Shared Function AddStamp(ByVal form As Form1, ByVal icon As String, ByVal color As String, ByVal left As String, _
+            ByVal top As String, ByVal width As String, ByVal height As String, ByVal text As String) As List(Of String)
         CType(form.Controls("cbostampicon"), ComboBox).SelectedItem = icon
         CType(form.Controls("cbostampcolor"), ComboBox).SelectedItem = color
         form.Controls("txtleft").Text = left
@@ -63,8 +63,8 @@ Public Class Form1Tests
         form.Controls("txtwidth").Text = width
         form.Controls("txtheight").Text = height
         form.Controls("txtstamptext").Text = text
-        CType(form.Controls("Button2"), Button).PerformClick()
-    End Sub
+        Return ClickAnswering(form, "Button2", Nothing)
+    End Function
 
     <Fact>
     Public Sub StartFillsTheIconAndColorLists()
@@ -102,6 +102,8 @@ Public Class Form1Tests
             ClickAnswering(form, "Button1", MakePdf("plain.pdf"))
             AddStamp(form, "Asls", "transparent", "10", "20", "30", "40", "as is")
             AddStamp(form, "TopSecret", "orange", "100", "50", "200", "150", "secret")
+            Assert.Contains("""abc""", Assert.Single(AddStamp(form, "Draft", "red", "10", "abc", "30", "40", "none")))
+            Assert.Single(AddStamp(form, "Draft", "red", "10", "20", "99999999999", "40", "none"))
             ClickAnswering(form, "Button3", saved)
         End Using
         Dim stamps As PdfAnnotations = PdfReader.Open(saved, PdfDocumentOpenMode.Import).Pages(0).Annotations
