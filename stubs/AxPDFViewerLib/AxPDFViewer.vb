@@ -26,20 +26,16 @@ Public Class AxPDFViewer
 
     ' 0 when loaded, -1 when the file can't be read as a PDF, -2 when it needs a password.
     Public Function LoadPDFFile(ByVal fileName As String) As Integer
-        Dim needsPassword As Boolean = False
         Try
             Dim data As Byte() = File.ReadAllBytes(fileName)
             Dim opened As PdfDocument = PdfReader.Open(New MemoryStream(data), PdfDocumentOpenMode.Modify, _
-                Sub(args As PdfPasswordProviderArgs)
-                    needsPassword = True
-                    args.Abort = True
-                End Sub)
+                Sub(args As PdfPasswordProviderArgs) args.Abort = True)
             If opened Is Nothing Then Return -2
             loaded = data
             stamps.Clear()
             Return 0
         Catch ex As Exception
-            Return If(needsPassword, -2, -1)
+            Return -1
         End Try
     End Function
 
