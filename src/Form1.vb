@@ -4,7 +4,7 @@ Public Class Form1
         ' The viewer receives this icon's position in the list, so reordering or inserting items
         ' changes the code sent for each stamp.
         cbostampicon.Items.Add("Approved")
-        cbostampicon.Items.Add("Asls")
+        cbostampicon.Items.Add("AsIs")
         cbostampicon.Items.Add("Confidential")
         cbostampicon.Items.Add("Departmental")
         cbostampicon.Items.Add("Draft")

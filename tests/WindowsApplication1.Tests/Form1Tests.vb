@@ -100,7 +100,7 @@ Public Class Form1Tests
         Dim saved As String = Path.Combine(folder, "stamped.pdf")
         Using form As Form1 = ShowForm()
             ClickAnswering(form, "Button1", MakePdf("plain.pdf"))
-            AddStamp(form, "Asls", "transparent", "10", "20", "30", "40", "as is")
+            AddStamp(form, "AsIs", "transparent", "10", "20", "30", "40", "as is")
             AddStamp(form, "TopSecret", "orange", "100", "50", "200", "150", "secret")
             Assert.Contains("""abc""", Assert.Single(AddStamp(form, "Draft", "red", "10", "abc", "30", "40", "none")))
             Assert.Single(AddStamp(form, "Draft", "red", "10", "20", "99999999999", "40", "none"))
