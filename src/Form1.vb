@@ -53,13 +53,9 @@ Public Class Form1
             ' Only -1 and -2 show a message; any other result shows nothing.
             If lresult = -1 Then
                 MessageBox.Show("Load Failed")
-            Else
-                If lresult = -2 Then
-                    MessageBox.Show("Password is not correct")
-                Else
-                End If
+            ElseIf lresult = -2 Then
+                MessageBox.Show("Password is not correct")
             End If
-        Else
         End If
 
     End Sub
