@@ -76,10 +76,8 @@ Public Class Form1
         SaveFileDialog1.Filter = "PDF file (*.pdf)|*.pdf||"
         SaveFileDialog1.DefaultExt = "pdf"
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Dim lresult As [Boolean]
-            lresult = AxPDFViewer1.SavePDF(SaveFileDialog1.FileName)
             ' A failed save shows no message.
-            If lresult Then
+            If AxPDFViewer1.SavePDF(SaveFileDialog1.FileName) Then
                 MessageBox.Show("Save " & SaveFileDialog1.FileName & " Completed")
             End If
         End If
