@@ -43,7 +43,6 @@ Public Class AxPDFViewer
     ' positions in Form1's lists.
     Public Sub PDFAddStamp(ByVal page As Integer, ByVal icon As Integer, ByVal left As Integer, ByVal top As Integer, _
             ByVal width As Integer, ByVal height As Integer, ByVal color As Integer, ByVal text As String)
-        If loaded Is Nothing Then Return
         stamps.Add( _
             Sub(document As PdfDocument)
                 Dim target As PdfPage = document.Pages(page - 1)
